@@ -31,16 +31,17 @@ Public Class CrossSales
 
             Dim s As String = Me.currentCrossSales(Me.currentIndex)
 
+            Dim altesBild As Image = Me.PictureBoxVerwandteArtikel.BackgroundImage
             Me.PictureBoxVerwandteArtikel.BackgroundImage = Image.FromFile(s)
+            If altesBild IsNot Nothing Then altesBild.Dispose()
             ' Names are matched to files by index, so productNames must be at least as long as
             ' files.
             Me.LabelMessage.Text = Me.currentProductNames(Me.currentIndex)
 
-            ' Advances only after a successful display, so a failing file is retried on every
-            ' tick.
             Me.currentIndex += 1
         Catch ex As Exception
-
+            ' A file that fails to load, or a missing name, is skipped on the next tick.
+            Me.currentIndex += 1
         End Try
     End Sub
 

@@ -51,9 +51,9 @@ Public Class ElicomInterface
             Dim Buffer As String = com1.ReadExisting()
             RaiseEvent LogMessage("Buffer: " & Buffer)
             RaiseEvent LogMessage("-> weight: " & ExtractWeight(Buffer) & vbCrLf)
-            ' Parse uses the current culture, so the swapped-in comma counts as the decimal mark
-            ' only where that culture uses one; signs and spaces are rejected.
-            Dim weight As Double = Double.Parse(Replace(ExtractWeight(Buffer), ".", ","), Globalization.NumberStyles.AllowDecimalPoint)
+            ' A comma from the scale is read as the decimal mark, whatever the current culture;
+            ' signs and spaces are rejected.
+            Dim weight As Double = Double.Parse(Replace(ExtractWeight(Buffer), ",", "."), Globalization.NumberStyles.AllowDecimalPoint, Globalization.CultureInfo.InvariantCulture)
             RaiseEvent WeightReadEvent(weight)
         Catch
             RaiseEvent LogMessage(Err.Description)

@@ -17,7 +17,8 @@ Public Class CrossSalesTests
             Dim label As Control = crossSales.Controls("LabelMessage")
             Dim pictureBox As Control = crossSales.Controls("PictureBoxVerwandteArtikel")
             Assert.Equal("Apfel", label.Text)
-            Assert.Equal(Color.Red.ToArgb(), CType(pictureBox.BackgroundImage, Bitmap).GetPixel(0, 0).ToArgb())
+            Dim first As Image = pictureBox.BackgroundImage
+            Assert.Equal(Color.Red.ToArgb(), CType(first, Bitmap).GetPixel(0, 0).ToArgb())
 
             Dim deadline As Date = Now.AddSeconds(4)
             While label.Text = "Apfel" AndAlso Now < deadline
@@ -26,6 +27,7 @@ Public Class CrossSalesTests
             End While
             Assert.Equal("Birne", label.Text)
             Assert.Equal(Color.Blue.ToArgb(), CType(pictureBox.BackgroundImage, Bitmap).GetPixel(0, 0).ToArgb())
+            Assert.Throws(Of ArgumentException)(Function() first.Width)
 
             crossSales.NechstesBild()
             Assert.Equal("Apfel", label.Text)
@@ -33,12 +35,13 @@ Public Class CrossSalesTests
     End Sub
 
     <Fact>
-    Public Sub PictureThatFailsToLoadIsRetriedAndChangesNothing()
+    Public Sub PictureThatFailsToLoadIsSkipped()
         Using crossSales As New DortaRia.CrossSales()
             crossSales.Show()
             crossSales.DisplayCrossSales({"missing.png", Picture(Color.Red)}, {"Apfel", "Birne"})
-            crossSales.NechstesBild()
             Assert.Equal("Willkommen!", crossSales.Controls("LabelMessage").Text)
+            crossSales.NechstesBild()
+            Assert.Equal("Birne", crossSales.Controls("LabelMessage").Text)
         End Using
     End Sub
 

@@ -8,7 +8,7 @@ Public Class ScaleTests
     Private scale As Process
 
     Public Sub New()
-        ' ReadSerialData reads the weight with the German decimal comma.
+        ' The control shows the weight with the German decimal comma.
         Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
     End Sub
 
@@ -44,6 +44,10 @@ Public Class ScaleTests
         ReadWeight()
         Assert.Equal({"Buffer: ST 0012.50kg" & vbCrLf, "-> weight: 0012.50" & vbCrLf}, messages)
         Assert.Equal({12.5}, weights)
+
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
+        ReadWeight()
+        Assert.Equal({12.5, 12.5}, weights)
     End Sub
 
     <Fact>
