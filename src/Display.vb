@@ -44,7 +44,7 @@ Public Class Display
     End Sub
 
     ' Wird ausgelöst wenn der Anwender die Position des Fensters verändert
-    Private Sub CrossSales_ResizeEnd(sender As System.Object, e As System.EventArgs) Handles Me.ResizeEnd
+    Private Sub Display_ResizeEnd(sender As System.Object, e As System.EventArgs) Handles Me.ResizeEnd
         ' Also raised when a move ends, so dragging the window stores its new position.
         SavePos()
     End Sub
