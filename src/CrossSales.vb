@@ -23,16 +23,14 @@ Public Class CrossSales
                 Return
             End If
 
-            ' Wraps back to the first picture after the last. An empty array still throws on the
-            ' next line; the catch swallows it and nothing changes.
+            ' Wraps back to the first picture after the last. An empty array still throws when the
+            ' file is read; the catch swallows it and nothing changes.
             If Me.currentIndex >= Me.currentCrossSales.Length Then
                 Me.currentIndex = 0
             End If
 
-            Dim s As String = Me.currentCrossSales(Me.currentIndex)
-
             Dim altesBild As Image = Me.PictureBoxVerwandteArtikel.BackgroundImage
-            Me.PictureBoxVerwandteArtikel.BackgroundImage = Image.FromFile(s)
+            Me.PictureBoxVerwandteArtikel.BackgroundImage = Image.FromFile(Me.currentCrossSales(Me.currentIndex))
             If altesBild IsNot Nothing Then altesBild.Dispose()
             ' Names are matched to files by index, so productNames must be at least as long as
             ' files.
