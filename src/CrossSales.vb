@@ -35,12 +35,12 @@ Public Class CrossSales
             ' Names are matched to files by index, so productNames must be at least as long as
             ' files.
             Me.LabelMessage.Text = Me.currentProductNames(Me.currentIndex)
-
-            Me.currentIndex += 1
         Catch ex As Exception
-            ' A file that fails to load, or a missing name, is skipped on the next tick.
-            Me.currentIndex += 1
+
         End Try
+
+        ' Also after a file that fails to load, or a missing name, so that one is skipped.
+        Me.currentIndex += 1
     End Sub
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
